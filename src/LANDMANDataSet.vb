@@ -1,0 +1,6 @@
+Partial Class LANDMANDataSet
+    Partial Class tdictionaryDataTable
+
+    End Class
+
+End Class
