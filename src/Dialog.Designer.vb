@@ -81,12 +81,12 @@
         Me.Lang50DataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.RangeDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.TdictionaryBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.LANDMANDataSet = New LANDMAN.LANDMANDataSet
+        Me.LANDMANDataSet = New Global.LANDMAN.LANDMANDataSet
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.btnIns = New System.Windows.Forms.Button
         Me.btnDel = New System.Windows.Forms.Button
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.TdictionaryTableAdapter = New LANDMAN.LANDMANDataSetTableAdapters.tdictionaryTableAdapter
+        Me.TdictionaryTableAdapter = New Global.LANDMAN.LANDMANDataSetTableAdapters.tdictionaryTableAdapter
         Me.Image1 = New System.Windows.Forms.PictureBox
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TdictionaryBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -607,9 +607,9 @@
     Public WithEvents Image1 As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents TdictionaryBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents LANDMANDataSet As LANDMAN.LANDMANDataSet
+    Friend WithEvents LANDMANDataSet As Global.LANDMAN.LANDMANDataSet
     Public WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents TdictionaryTableAdapter As LANDMAN.LANDMANDataSetTableAdapters.tdictionaryTableAdapter
+    Friend WithEvents TdictionaryTableAdapter As Global.LANDMAN.LANDMANDataSetTableAdapters.tdictionaryTableAdapter
     Friend WithEvents GermanDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents EnglishDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Lang1DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
