@@ -7,18 +7,24 @@ Imports System.Data.Common
 ''' </summary>
 Public Class DBConnect
 
+    Private dbType As String
     Private conn As DbConnection
     Public reader As DbDataReader
 
     Public Sub setDataBase(ByVal dbType As String)
-        If LCase(dbType) = "sqlserver" Then
-            conn = New SqlClient.SqlConnection(prefConnectionString)
-        Else
-            conn = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & prefDatabase)
-        End If
+        Me.dbType = LCase(dbType)
+        conn = Nothing
     End Sub
 
+    ''' <summary>Opens the connection; it is made on first use, for the type setDataBase chose.</summary>
     Public Sub connect()
+        If conn Is Nothing Then
+            If dbType = "sqlserver" Then
+                conn = New SqlClient.SqlConnection(prefConnectionString)
+            Else
+                conn = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & prefDatabase)
+            End If
+        End If
         If conn.State <> ConnectionState.Open Then conn.Open()
     End Sub
 

@@ -131,7 +131,7 @@ Public Class PMHTranslateFeat
                 ' The second language is passed only when the single-language option is checked.
                 ' Otherwise an empty string is passed.
                 If bTransSingleLan Then
-                    sLangListOut = sLangList2
+                    sLangListOut = getColumnName(sLangList2)
                 Else
                     sLangListOut = ""
                 End If

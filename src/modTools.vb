@@ -336,7 +336,7 @@ Fehler:
             conn.Add(CStr(i), obj.GetText)
             i += 1
         ElseIf TypeOf obj Is SldWorks.SFSymbol Then
-            conn.Add(CStr(i), obj.GetText)
+            conn.Add(CStr(i), obj.GetText(2))
             i += 1
         ElseIf TypeOf obj Is SldWorks.SketchBlockInstance Then
             Dim objBlock As SldWorks.SketchBlockInstance

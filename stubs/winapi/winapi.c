@@ -72,7 +72,7 @@ static int eq_ci(const char *b, const char *e, const char *s)
 typedef struct {
     int sec_found, key_found;
     size_t sec_begin, sec_end; /* header line start; start of next header or EOF */
-    size_t ins;                /* just after the section's last non-blank line */
+    size_t ins;                /* just after the section's last key (non-blank, non-; line) */
     size_t key_begin, key_end; /* the key's line, including its newline */
     const char *val, *val_end; /* the value, trimmed */
 } ini_loc;
