@@ -121,7 +121,9 @@ Public Class PMHTranslateFeat
 
             trcMsg("protokoll: " & prefHomePath & "\log\protokoll.txt")
             ' FileMode.Create truncates the log, so each run lists only its own untranslated
-            ' texts. The file must be open before translateDrw runs.
+            ' texts. The file must be open before translateDrw runs; the one initGlobalVars opened on
+            ' the same path is closed first, as it holds the file.
+            If theProtFile IsNot Nothing Then theProtFile.Close()
             theProtFile = New System.IO.StreamWriter(New System.IO.FileStream(prefHomePath & "\log\protokoll.txt", IO.FileMode.Create))
             theProtFile.WriteLine("Folgende Texte konnten nicht übersetzt werden:")
 

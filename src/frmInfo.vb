@@ -1,5 +1,5 @@
 ''' <summary>
-''' About box: the add-in's title and version from My.Application.Info, and a button that closes it.
+''' About box: the add-in's title, description and version, and a button that closes it.
 ''' </summary>
 Friend Class frmInfo
     Inherits System.Windows.Forms.Form
@@ -9,11 +9,14 @@ Friend Class frmInfo
     Friend WithEvents OKButton As New System.Windows.Forms.Button
 
     Public Sub New()
+        ' My.Application.Info names the program that hosts the add-in when it is a managed one; the
+        ' about box shows the add-in's own assembly, as under SolidWorks.
+        Dim info As New ApplicationServices.AssemblyInfo(GetType(frmInfo).Assembly)
         lblTitle.SetBounds(12, 12, 300, 20)
         lblTitle.Font = New System.Drawing.Font(lblTitle.Font, System.Drawing.FontStyle.Bold)
-        lblTitle.Text = My.Application.Info.Title
+        lblTitle.Text = info.Title
         lblVersion.SetBounds(12, 40, 300, 40)
-        lblVersion.Text = My.Application.Info.Description & vbCrLf & "Version " & My.Application.Info.Version.ToString
+        lblVersion.Text = info.Description & vbCrLf & "Version " & info.Version.ToString
         OKButton.SetBounds(222, 90, 90, 26)
         OKButton.Text = "OK"
         OKButton.DialogResult = System.Windows.Forms.DialogResult.OK
