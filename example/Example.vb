@@ -49,6 +49,9 @@ Public Module Example
     Public Sub Run(ByVal args() As String)
         Dim cmd = args(0).ToLower()
         Dim choices = args.Skip(1).ToList()
+        Output.Clear()
+        ' Started anew on this thread: the timer ticks in the message loop of the thread that started it.
+        answer.Stop()
         answer.Start()
         ' The key as RegisterFunction writes it (doubled backslashes and all).
         Dim addinKey = "SOFTWARE\\SolidWorks\\SolidWorks 2013\\Addins\\{" & GetType(LANDMAN.LANDMAN).GUID.ToString() & "}"
