@@ -156,7 +156,7 @@ Public Class PMHInsert
 			theDBConnection.connect()
 			theDBConnection.query(sql)
 			Do While theDBConnection.reader.Read
-				w = theDBConnection.reader.Item(column)
+				w = theDBConnection.reader.Item(column) & "" ' a NULL cell reads as ""
 				' Search reads the whole table and filters in code, so it ignores the range chosen
 				' in the range combobox. An empty filter or a lone "%" lists every row.
 				If Me.filter_Renamed.Text = "" Or Me.filter_Renamed.Text = "%" Then
@@ -176,7 +176,7 @@ Public Class PMHInsert
 						' Filter "%x" is the matching case-insensitive suffix test on the last Len
 						' - 1 characters.
 						If LCase(Right(w, Len(Me.filter_Renamed.Text) - 1)) = LCase(Right(Me.filter_Renamed.Text, Len(Me.filter_Renamed.Text) - 1)) Then Me.list.AddItems(w)
-					ElseIf theDBConnection.reader.Item(column) = Me.filter_Renamed.Text Then
+					ElseIf w = Me.filter_Renamed.Text Then
 						Me.list.AddItems(w)
 					End If
 
