@@ -18,7 +18,8 @@ fi
 
 if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:91
-  if [ ! -e /tmp/.X11-unix/X91 ]; then
+  if ! pgrep -f "Xvfb :91" >/dev/null; then
+    rm -f /tmp/.X11-unix/X91 /tmp/.X91-lock
     Xvfb :91 -screen 0 1280x1024x24 -nolisten tcp >"$root/.run/xvfb.log" 2>&1 &
     for _ in $(seq 50); do [ -e /tmp/.X11-unix/X91 ] && break; sleep 0.1; done
   fi
@@ -28,6 +29,7 @@ if ! (exec 3<>"/dev/tcp/127.0.0.1/$LANDMAN_SQL_PORT") 2>/dev/null; then
   log="$root/.run/sqlserver-$LANDMAN_SQL_PORT.log"
   mono "$root/stubs/SqlServer/bin/Debug/net48/SqlServer.exe" "$LANDMAN_SQL_PORT" "$LANDMAN_SQL_DATA" \
     "$root/src/home/data/tdictionary.sql" ${LANDMAN_SQL_SEED:-} >"$log" 2>&1 &
+  LANDMAN_SQL_PID=$!
   for _ in $(seq 100); do grep -q listening "$log" 2>/dev/null && break; sleep 0.1; done
   grep -q listening "$log" || { cat "$log" >&2; return 1 2>/dev/null || exit 1; }
 fi
