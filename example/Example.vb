@@ -80,23 +80,14 @@ Public Module Example
             Case "unload"
                 AddIn.DisconnectFromSW()
                 Say("Menüs: " & Host.Menus.Count & ", Symbolleisten: " & Host.Toolbars.Count)
-            Case "translate"
-                Dim page As New PMHTranslate
-                page.oDoc = Doc
-                page.show()
-                OnPage(choices)
-            Case "translatefeat"
-                Dim page As New PMHTranslateFeat
-                page.oDoc = Doc
-                page.show()
-                OnPage(choices)
-            Case "insert"
-                Dim page As New PMHInsert
-                page.oDoc = Doc
-                page.show()
-                OnPage(choices)
-            Case "addword"
-                Dim page As New PMHAddWord
+            Case "translate", "translatefeat", "insert", "addword"
+                Dim page As Object = Nothing
+                Select Case cmd
+                    Case "translate" : page = New PMHTranslate
+                    Case "translatefeat" : page = New PMHTranslateFeat
+                    Case "insert" : page = New PMHInsert
+                    Case "addword" : page = New PMHAddWord
+                End Select
                 page.oDoc = Doc
                 page.show()
                 OnPage(choices)

@@ -12,9 +12,7 @@ export PATH="$root/stubs/Viewer/bin/Debug/net48:$PATH"
 mkdir -p "$root/.run"
 
 # The registry: the add-in's home folder is src/home of this checkout.
-if [ ! -f "$LANDMAN_REGISTRY" ]; then
-  printf '[HKEY_LOCAL_MACHINE\\SOFTWARE\\SOLDAFEN-SOLUTION\\LANDMAN 2013]\nhome=%s\n' "$root/src/home" > "$LANDMAN_REGISTRY"
-fi
+printf '[HKEY_LOCAL_MACHINE\\SOFTWARE\\SOLDAFEN-SOLUTION\\LANDMAN 2013]\nhome=%s\n' "$root/src/home" > "$LANDMAN_REGISTRY"
 
 if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:91
