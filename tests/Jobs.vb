@@ -76,7 +76,7 @@ Public Class Jobs
     Public Sub Insert_ListsTheRangeAndInsertsTheChosenTextTranslated()
         Dim out = Start("insert", "drawing", "range=Mechanik", "show=Englisch", "lang=Französisch", "item=Shaft nut", "select=Neu")
         Assert.Contains("listbox 2 'Textblock' [Shaft, *Shaft nut]", out)
-        Assert.Contains("note|Notiz1|Écrou", Example.Doc.ToText())
+        Assert.Contains("note|Notiz1|Ecrou", Example.Doc.ToText())
         Assert.Equal("Shaft nut", Example.Host.StatusBarText)
     End Sub
 

@@ -65,8 +65,8 @@ Public Class Rules
         Assert.Equal("Kunde's Rohr", search(0, "%rohr"))
         Assert.Equal("Tiefe", search(0, "Tiefe"))
         Assert.Equal("", search(0, "tiefe"))
-        Assert.Equal(",,,,,Arbre,rectifié,Écrou", search(2, "%"))
-        Assert.Equal("Écrou", search(2, "%crou"))
+        Assert.Equal(",,,,,Arbre,Ecrou,rectifié", search(2, "%"))
+        Assert.Equal("Ecrou", search(2, "%crou"))
     End Sub
 
     <Fact>

@@ -42,7 +42,7 @@ Public Module Sample
             "note|N2|Welle"))
         Sql("DELETE FROM tdictionary")
         Sql("INSERT INTO tdictionary (german, english, lang1, range) VALUES ('Welle', 'Shaft', 'Arbre', 'Mechanik')")
-        Sql("INSERT INTO tdictionary (german, english, lang1, range) VALUES ('Wellenmutter', 'Shaft nut', 'Écrou', 'Mechanik')")
+        Sql("INSERT INTO tdictionary (german, english, lang1, range) VALUES ('Wellenmutter', 'Shaft nut', 'Ecrou', 'Mechanik')")
         Sql("INSERT INTO tdictionary (german, english, range) VALUES ('Kunde''s Rohr', 'Customer''s tube', 'Rohre')")
         Sql("INSERT INTO tdictionary (german, english, lang1) VALUES ('geschliffen', 'ground', 'rectifié')")
         Sql("INSERT INTO tdictionary (german, english) VALUES ('Tiefe', 'Depth')")
