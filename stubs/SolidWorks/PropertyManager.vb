@@ -1,6 +1,6 @@
 ' Stand-in for the SolidWorks 2013 API (SldWorks: property manager pages, group boxes and controls),
-' for running and testing the add-in without the host. The host-side members (Control, Group, Choose,
-' Click, Type, Press, Expand, PressHelp, ToText) do what a user does on the page and call the add-in's
+' for running and testing the add-in without the host. The host-side members (Control, Choose, Click,
+' Type, Press, ToText) do what a user does on the page and call the add-in's
 ' handler as the host does.
 Namespace SldWorks
 
@@ -60,14 +60,6 @@ Namespace SldWorks
             Return Controls.FindLast(Function(c) c.Caption = Caption)
         End Function
 
-        Public Function Group(Id As Integer) As PropertyManagerPageGroup
-            Return Groups.FindLast(Function(g) g.Id = Id)
-        End Function
-
-        Public Function PressHelp() As Boolean
-            Return Handler IsNot Nothing AndAlso Handler.OnHelp()
-        End Function
-
         Public Function ToText() As String
             Dim sb As New StringBuilder
             sb.AppendLine("page '" & Title & "'" & If(Visible, " (shown)", ""))
@@ -118,12 +110,6 @@ Namespace SldWorks
             Page.Controls.Add(c)
             Return c
         End Function
-
-        ' Host side: the user opens (True) or closes the group.
-        Public Sub Expand(Expanded As Boolean)
-            Me.Expanded = Expanded
-            If Page.Handler IsNot Nothing Then Page.Handler.OnGroupExpand(Id, Expanded)
-        End Sub
     End Class
 
     Public Class PropertyManagerPageControl
@@ -185,14 +171,6 @@ Namespace SldWorks
     Public Class PropertyManagerPageOption
         Inherits PropertyManagerPageControl
         Public Checked As Boolean
-
-        ' Checks this option and unchecks the others of its group.
-        Public Sub Click()
-            For Each o In Group.Page.Controls.OfType(Of PropertyManagerPageOption)().Where(Function(x) x.Group Is Group)
-                o.Checked = o Is Me
-            Next
-            If Handler IsNot Nothing Then Handler.OnOptionCheck(Id)
-        End Sub
 
         Protected Overrides Function State() As String
             Return If(Checked, " (o)", " ( )")

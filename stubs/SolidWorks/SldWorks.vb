@@ -109,11 +109,6 @@ Namespace SldWorks
             Return doc
         End Function
 
-        ' Host side: call a menu or toolbar callback of the add-in by name, as the host does.
-        Public Sub RunCallback(Name As String)
-            CallByName(AddinCallbacks, Name, CallType.Method)
-        End Sub
-
         Friend Sub FillSelectionBoxes(doc As ModelDoc)
             If doc IsNot activeDocument Then Return
             For Each p In Pages
@@ -141,7 +136,6 @@ Namespace SldWorks
         Private filePath As String = ""
         Private ReadOnly selMgr As New SelectionMgr
         Private ReadOnly customInfo As New Dictionary(Of String, String)
-        Public RebuildCount As Integer
 
         Public ReadOnly Property SelectionManager As SelectionMgr
             Get
@@ -178,7 +172,6 @@ Namespace SldWorks
         End Function
 
         Public Function EditRebuild() As Boolean
-            RebuildCount += 1
             Return True
         End Function
 
