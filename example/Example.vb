@@ -65,6 +65,7 @@ Public Module Example
 
         Host = New SldWorks.SldWorks
         AddIn = New LANDMAN.LANDMAN
+        Doc = Nothing
         Say("ConnectToSW: " & AddIn.ConnectToSW(Host, 1))
         If cmd <> "dictionary" And choices.Count > 0 AndAlso Not choices(0).Contains("=") Then
             Doc = Host.OpenDoc(choices(0))

@@ -377,7 +377,7 @@ ErrorHandler:
 
     Sub anHelp()
         trcMsg("hh.exe " & prefHomePath & "\doc\manual.chm")
-        Shell("hh.exe " & prefHomePath & "\doc\manual.chm", AppWinStyle.NormalFocus)
+        Shell("hh.exe """ & prefHomePath & "\doc\manual.chm""", AppWinStyle.NormalFocus)
     End Sub
 
     Sub anTranslate()

@@ -20,6 +20,7 @@ Public Class PMHTranslateFeat
     Dim groupOpt As PropertyManagerPageGroup
     Dim opti1 As PropertyManagerPageCheckbox
     Dim props As PropertyManagerPageCheckbox 'Properties
+    Dim propsExt As PropertyManagerPageCheckbox 'Properties (Extras)
     Dim explode As PropertyManagerPageCheckbox 'Explode assembly
     Dim tiff As PropertyManagerPageCheckbox
     Dim setLan As PropertyManagerPageCheckbox
@@ -97,7 +98,7 @@ Public Class PMHTranslateFeat
 
             groupExt = propMan.AddGroupBox(12 + 2 + 2 + 1, "Extras", 4)
             opti1 = groupExt.AddControl((12), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrProtocol, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Visible Or swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Protkoll")
-            props = groupExt.AddControl((12 + 4), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Visible Or swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Platzhalter umwandeln")
+            propsExt = groupExt.AddControl((12 + 4), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Visible Or swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Platzhalter umwandeln")
             transSingleLang = groupExt.AddControl((12 + 2), (swPropertyManagerPageControlType_e.swControlType_Checkbox), "Einzelne Sprache", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Einzelne Sprache übersetzen")
             langList2 = groupExt.AddControl((12 + 3), (swPropertyManagerPageControlType_e.swControlType_Combobox), "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Enabled Or swPropertyManagerPageControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
             For i As Int16 = 0 To prefNoOfLanguges - 1
@@ -172,7 +173,7 @@ Public Class PMHTranslateFeat
             ' for notepad to exit.
             If bOpti1 = True Then
                 trcMsg("Call Shell('notepad " & prefHomePath & "\log\protokoll.txt')")
-                Shell("notepad " & prefHomePath & "\log\protokoll.txt")
+                Shell("notepad """ & prefHomePath & "\log\protokoll.txt""")
             End If
 
             trcMsg("Set oDoc = Nothing")
@@ -186,10 +187,16 @@ Public Class PMHTranslateFeat
 
         Exit Sub
 
-' Any runtime error above ends the remaining steps, releases oDoc and is reported through errMsg.
+' Any runtime error above ends the remaining steps, releases oDoc, is reported through errMsg and
+' shown, and closes the protocol file, so that its lines are written and the file is free again.
 errHandler:
         oDoc = Nothing
         errMsg(Err, "PMHTranslate", "AfterClose")
+        MsgBox(Err.Description)
+        If Not theProtFile Is Nothing Then
+            theProtFile.Close()
+            theProtFile = Nothing
+        End If
     End Sub
 
     Private Function onActiveXControlCreated(id As Integer, status As Boolean) As Integer Implements PropertyManagerPage2Handler2.OnActiveXControlCreated
@@ -219,7 +226,7 @@ errHandler:
         nReason = reason ' set reason for later processing
 
         ' Stored in the shared transProps rather than in a field of this class.
-        transProps = props.Checked
+        transProps = props.Checked Or propsExt.Checked
         bTransAll = transAll.Checked
         bTransSingleLan = transSingleLang.Checked
         sLangList2 = langList2.ItemText(langList2.CurrentSelection)
@@ -252,7 +259,7 @@ errHandler:
     Private Function onHelp() As Boolean Implements PropertyManagerPage2Handler2.OnHelp
 
         trcMsg("hh.exe " & prefHomePath & "\doc\manual.chm")
-        Shell("hh.exe " & prefHomePath & "\doc\manual.chm", AppWinStyle.NormalFocus)
+        Shell("hh.exe """ & prefHomePath & "\doc\manual.chm""", AppWinStyle.NormalFocus)
     End Function
 
     Private Sub onListboxSelectionChanged(id As Integer, item As Integer) Implements PropertyManagerPage2Handler2.OnListboxSelectionChanged

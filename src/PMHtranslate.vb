@@ -22,6 +22,7 @@ Public Class PMHTranslate
     Private groupOpt As PropertyManagerPageGroup
     Private opti1 As PropertyManagerPageCheckbox
     Private props As PropertyManagerPageCheckbox
+    Private propsExt As PropertyManagerPageCheckbox
     Private explode As PropertyManagerPageCheckbox
     Private tiff As PropertyManagerPageCheckbox
     Private sel As PropertyManagerPageSelectionbox
@@ -142,8 +143,7 @@ Public Class PMHTranslate
             swAddControlOptions_e.swControlOptions_Visible,
             "Tiff erzeugen")
 
-        ' This checkbox is replaced further down when props is assigned again. OnClose reads only
-        ' that later checkbox.
+        ' OnClose reads this checkbox and its twin propsExt in the Extras group into transProps.
         props = groupOpt.AddControl(16, _
                   swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrTransVars, _
                   swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, _
@@ -167,9 +167,7 @@ Public Class PMHTranslate
             swAddControlOptions_e.swControlOptions_Enabled + _
             swAddControlOptions_e.swControlOptions_Visible, "Protkoll")
 
-        ' From here on, props refers to this checkbox, which is the one OnClose reads into
-        ' transProps.
-        props = groupExt.AddControl(16, _
+        propsExt = groupExt.AddControl(16, _
                     swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrTransVars, _
                     swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, _
                     swAddControlOptions_e.swControlOptions_Enabled + _
@@ -273,7 +271,7 @@ Public Class PMHTranslate
                 If bOpti1 Then
                     s = "Call Shell('notepad " & prefHomePath & "\log\protokoll.txt')"
                     Call trcMsg(s)
-                    Shell("notepad " & prefHomePath & "\log\protokoll.txt", AppWinStyle.MinimizedFocus)
+                    Shell("notepad """ & prefHomePath & "\log\protokoll.txt""", AppWinStyle.MinimizedFocus)
                 End If
 
                 s = "Set oDoc = Nothing"
@@ -285,13 +283,16 @@ Public Class PMHTranslate
 
             oDoc = Nothing
         Catch e As Exception
-            ' On any failure, a note goes to the log if it is still open, and oDoc is always
-            ' released.
+            ' On any failure, a note goes to the log if it is still open and the log is closed,
+            ' oDoc is always released and the user is told.
             If theProtFile IsNot Nothing Then
                 theProtFile.WriteLine("Folgende Texte konnten nicht übersetzt werden: PMHTranslate AfterClose")
+                theProtFile.Close()
+                theProtFile = Nothing
             End If
             oDoc = Nothing
             Debug.Print(e.Message)
+            MsgBox(e.Message)
         End Try
     End Sub
 
@@ -330,11 +331,11 @@ Public Class PMHTranslate
         Call trcMsg(s)
 
         nReason = Reason
-        transProps = props.Checked
+        transProps = props.Checked Or propsExt.Checked
         bTransAll = transAll.Checked
         bTransSingleLan = transSingleLang.Checked
         ' An empty sLangList2 means no single language was chosen.
-        If bTransSingleLan Then
+        If bTransSingleLan And langList2.CurrentSelection >= 0 Then
             sLangList2 = prefLanguages(langList2.CurrentSelection).column
         Else
             sLangList2 = ""
@@ -377,7 +378,7 @@ Public Class PMHTranslate
     Private Function PropertyManagerPage2Handler2_OnHelp() As Boolean Implements PropertyManagerPage2Handler2.OnHelp
         Dim s As String = "hh.exe " & prefHomePath & "\doc\manual.chm"
         Call trcMsg(s)
-        Shell("hh.exe " & prefHomePath & "\doc\manual.chm", AppWinStyle.NormalFocus)
+        Shell("hh.exe """ & prefHomePath & "\doc\manual.chm""", AppWinStyle.NormalFocus)
     End Function
 
 

@@ -123,11 +123,13 @@ Public Class PMHInsert
 
 	''' <summary>
 	''' Every new selection in the drawing inserts a note with the text block currently picked in
-	''' the list, translated into the langList language. This fires only while oDoc is set. OnClose
-	''' and AfterClose set it to Nothing, which unhooks the WithEvents handler.
+	''' the list, translated into the langList language; nothing while either is not picked. This
+	''' fires only while oDoc is set. OnClose and AfterClose set it to Nothing, which unhooks the
+	''' WithEvents handler.
 	''' </summary>
 	Private Function oDoc_NewSelectionNotify() As Integer Handles oDoc.NewSelectionNotify
 
+		If Me.list.CurrentSelection < 0 Or Me.langList.CurrentSelection < 0 Then Exit Function
 		Dim textblock As String = Me.list.ItemText(Me.list.CurrentSelection)
 
 		Dim translation As String = translate(textblock, getColumnName(Me.langList.ItemText(Me.langList.CurrentSelection)), "", True)
@@ -143,6 +145,7 @@ Public Class PMHInsert
 	End Function
 
 	Private Sub PropertyManagerPage2Handler2_OnButtonPress(Id As Integer) Implements SWPublished.IPropertyManagerPage2Handler2.OnButtonPress
+		On Error GoTo errorhandler
 		If Id = 4 Then
 			Me.list.Clear()
 			' The column comes from the display language combobox, so the search lists texts in
@@ -184,6 +187,11 @@ Public Class PMHInsert
 			Loop
 			theDBConnection.disconnect()
 		End If
+		Exit Sub
+errorhandler:
+		' Closes the connection that a failed query or read left open.
+		theDBConnection.disconnect()
+		errMsg(Err, "PMHInsert", "search()")
 	End Sub
 
 	Private Sub PropertyManagerPage2Handler2_OnCheckboxCheck(Id As Integer, Checked As Boolean) Implements SWPublished.IPropertyManagerPage2Handler2.OnCheckboxCheck
@@ -247,7 +255,7 @@ errorhandler:
 
 	Private Function PropertyManagerPage2Handler2_OnHelp() As Boolean Implements SWPublished.IPropertyManagerPage2Handler2.OnHelp
 		trcMsg("hh.exe " & prefHomePath & "\doc\manual.chm")
-		Shell("hh.exe " & prefHomePath & "\doc\manual.chm", AppWinStyle.NormalFocus)
+		Shell("hh.exe """ & prefHomePath & "\doc\manual.chm""", AppWinStyle.NormalFocus)
 	End Function
 
 	Private Sub PropertyManagerPage2Handler2_OnListboxSelectionChanged(Id As Integer, Item As Integer) Implements SWPublished.IPropertyManagerPage2Handler2.OnListboxSelectionChanged
@@ -438,7 +446,7 @@ errorhandler:
 
 	Private Function PropertyManagerPage2Handler2_OnHelp() As Boolean Implements SWPublished.IPropertyManagerPage2Handler2.OnHelp
 		trcMsg("hh.exe " & prefHomePath & "\doc\manual.chm")
-		Shell("hh.exe " & prefHomePath & "\doc\manual.chm", AppWinStyle.NormalFocus)
+		Shell("hh.exe """ & prefHomePath & "\doc\manual.chm""", AppWinStyle.NormalFocus)
 	End Function
 
 	Private Sub PropertyManagerPage2Handler2_OnListboxSelectionChanged(Id As Integer, Item As Integer) Implements SWPublished.IPropertyManagerPage2Handler2.OnListboxSelectionChanged

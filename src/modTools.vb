@@ -449,7 +449,7 @@ Fehler:
                 MsgBox("Excel-basierte Stücklisten können nicht übersetzt werde!")
             End If
         Catch ex As Exception
-            trcMsg("translateObject() end")
+            errMsg(Err, "modTools", "translateObject")
         End Try
 
     End Sub
@@ -493,9 +493,6 @@ Fehler:
         sql = "SELECT " & lang & " FROM tdictionary where " & lang & " = '" & escapeSQL(word) & "'"
         trcMsg(sql)
 
-        If InStr(sql, Chr(34)) > 0 Then
-            Exit Function
-        End If
         theDBConnection.connect()
         theDBConnection.query(sql)
         existsWord = False
@@ -825,7 +822,7 @@ Fehler:
     Public Function isLanguage(ByRef name As String, ByRef lang As String) As Boolean
 
         isLanguage = False
-        If Left(Right(name, Len(name) - 5), Len(lang)) = lang And Left(name, 5) = "LANG_" Then isLanguage = True
+        If Left(name, 5) = "LANG_" AndAlso Left(Right(name, Len(name) - 5), Len(lang)) = lang Then isLanguage = True
 
     End Function
 

@@ -46,6 +46,10 @@ Public Class Jobs
         Assert.True(File.Exists(Path.Combine(Dir, "drawing-0.tif")) And File.Exists(Path.Combine(Dir, "drawing-1.tif")))
         Assert.Contains("keine Übersetzung: Bolzen", Protocol())
         Assert.Contains("keine Übersetzung: max", Protocol())
+        Assert.Contains("note|Titel|Shaft|", OptionsPlaceholderRun(New PMHTranslate))
+        ' A failure (no drawing) still leaves the protocol written and free.
+        Start("translate", "lang=Englisch", "all")
+        Assert.Contains("PMHTranslate AfterClose", Protocol())
     End Sub
 
     <Fact>
@@ -56,6 +60,18 @@ Public Class Jobs
         Assert.Contains("table|Tab|2|Position|Arbre|1|Bolzen", t)
         Assert.Contains("note|N2|Welle", t)
     End Sub
+
+    ' The page with "Alles übersetzen" and the Options group's placeholder box checked, closed with OK:
+    ' the drawing as it is then.
+    Private Function OptionsPlaceholderRun(ByVal page As Object) As String
+        Dim doc = Example.Host.OpenDoc(Drawing)
+        page.oDoc = doc
+        page.show()
+        Example.Host.ActivePage.Control(13, swPropertyManagerPageControlType_e.swControlType_Checkbox).Click(True)
+        Example.Host.ActivePage.Controls.OfType(Of SldWorks.PropertyManagerPageCheckbox)().First(Function(c) c.Caption = lstrTransVars).Click(True)
+        Example.Host.ActivePage.Close(True)
+        Return doc.ToText()
+    End Function
 
     <Fact>
     Public Sub Translate_Cancelled_ChangesNothing()
@@ -70,6 +86,10 @@ Public Class Jobs
         Assert.Contains("note|LANG_english_2|Arbre", t)
         Assert.Contains("note|LANG_german_1|Welle", t)
         Assert.StartsWith("Folgende Texte konnten nicht übersetzt werden:", Protocol())
+        Assert.Contains("note|Titel|Shaft|", OptionsPlaceholderRun(New PMHTranslateFeat))
+        ' A failure in the TIFF export (no drawing) still leaves the protocol written and free.
+        Start("translatefeat", "lang=Englisch", "tiff")
+        Assert.StartsWith("Folgende Texte konnten nicht übersetzt werden:", Protocol())
     End Sub
 
     <Fact>
@@ -82,9 +102,13 @@ Public Class Jobs
 
     <Fact>
     Public Sub AddWord_OpensTheEntryFormForEachUnknownTextAndSavesIt()
-        Dim out = Start("addword", "drawing", "lang=Deutsch", "select=Sym", "select=LANG_german_1", "select=Neu")
+        ' A known text with an inch mark is known as any other.
+        File.AppendAllText(Drawing, vbLf & "note|Zoll|Rohr 1/2""")
+        Sql("INSERT INTO tdictionary (german) VALUES ('Rohr 1/2""')")
+        Dim out = Start("addword", "drawing", "lang=Deutsch", "select=Sym", "select=LANG_german_1", "select=Neu", "select=Zoll")
         Assert.Contains("Eintrag: Deutsch=Bolzen; Englisch=; Französisch=", out)
         Assert.DoesNotContain("Eintrag: Deutsch=Welle", out)
+        Assert.DoesNotContain("Eintrag: Deutsch=Rohr", out)
         Assert.Equal({"Bolzen||"}, Sql("SELECT german, english, lang1 FROM tdictionary WHERE german = 'Bolzen'"))
     End Sub
 
