@@ -83,28 +83,28 @@ Public Class PMHTranslateFeat
             object_selection(3) = swSelectType_e.swSelSFSYMBOLS
 
             groupLan = propMan.AddGroupBox(2, lstrNewLanguage, 12)
-            langList = groupLan.AddControl(13, (swPropertyManagerPageControlType_e.swControlType_Combobox), lstrLangToInsert, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Visible Or swPropertyManagerPageControlOptions_e.swControlOptions_Enabled Or swPropertyManagerPageControlOptions_e.swControlOptions_SmallGapAbove, "Sprache")
+            langList = groupLan.AddControl(13, (swPropertyManagerPageControlType_e.swControlType_Combobox), lstrLangToInsert, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Sprache")
             For i As Int16 = 0 To prefNoOfLanguges - 1
                 langList.AddItems(prefLanguages(i).name)
             Next
 
             groupOpt = propMan.AddGroupBox(11, "Optionen", 12)
-            tiff = groupOpt.AddControl((12 + 3), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrCreateTiff, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Visible Or swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Tiff erzeugen")
-            props = groupOpt.AddControl((12 + 4), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Visible Or swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Platzhalter übersetzen")
-            transAll = groupOpt.AddControl((12 + 1), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransCompleteDrw, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Visible Or swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Alles übersetzen")
+            tiff = groupOpt.AddControl((12 + 3), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrCreateTiff, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Tiff erzeugen")
+            props = groupOpt.AddControl((12 + 4), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Platzhalter übersetzen")
+            transAll = groupOpt.AddControl((12 + 1), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransCompleteDrw, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Alles übersetzen")
             ' Full translation is on by default. Without it, OK only runs the TIFF export and the
             ' log handling.
             transAll.Checked = True
 
             groupExt = propMan.AddGroupBox(12 + 2 + 2 + 1, "Extras", 4)
-            opti1 = groupExt.AddControl((12), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrProtocol, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Visible Or swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Protkoll")
-            propsExt = groupExt.AddControl((12 + 4), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Visible Or swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Platzhalter umwandeln")
-            transSingleLang = groupExt.AddControl((12 + 2), (swPropertyManagerPageControlType_e.swControlType_Checkbox), "Einzelne Sprache", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Einzelne Sprache übersetzen")
-            langList2 = groupExt.AddControl((12 + 3), (swPropertyManagerPageControlType_e.swControlType_Combobox), "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Enabled Or swPropertyManagerPageControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
+            opti1 = groupExt.AddControl((12), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrProtocol, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Protkoll")
+            propsExt = groupExt.AddControl((12 + 4), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Platzhalter umwandeln")
+            transSingleLang = groupExt.AddControl((12 + 2), (swPropertyManagerPageControlType_e.swControlType_Checkbox), "Einzelne Sprache", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Einzelne Sprache übersetzen")
+            langList2 = groupExt.AddControl((12 + 3), (swPropertyManagerPageControlType_e.swControlType_Combobox), "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
             For i As Int16 = 0 To prefNoOfLanguges - 1
                 langList2.AddItems(prefLanguages(i).name)
             Next
-            setLan = groupExt.AddControl((16), (swPropertyManagerPageControlType_e.swControlType_Checkbox), "Sprache setzen", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swPropertyManagerPageControlOptions_e.swControlOptions_Enabled, "Sprache setzen")
+            setLan = groupExt.AddControl((16), (swPropertyManagerPageControlType_e.swControlType_Checkbox), "Sprache setzen", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Sprache setzen")
 
     End Sub ' initPage
 

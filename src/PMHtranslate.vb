@@ -97,7 +97,7 @@ Public Class PMHTranslate
                                                    Me, il)
         ' Add a message to be displayed on the PropertyManager page
         propMan.SetMessage(lstrTransMessage, _
-            swPropertyManagerPageMessageVisibility_e.swImportantMessageBox)
+            swPropertyManagerPageMessageVisibility.swImportantMessageBox)
 
         ' Add a group box to the PropertyManager page
         groupSel = propMan.AddGroupBox(8, "Auswahl", _

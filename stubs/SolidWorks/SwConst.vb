@@ -32,7 +32,7 @@ Namespace SwConst
         swPropertyManagerOptions_CancelButton = 2
     End Enum
 
-    Public Enum swPropertyManagerPageMessageVisibility_e
+    Public Enum swPropertyManagerPageMessageVisibility
         swNoMessageBox = 1
         swMessageBoxHidden = 2
         swMessageBoxVisible = 3
@@ -47,13 +47,6 @@ Namespace SwConst
     End Enum
 
     Public Enum swAddControlOptions_e
-        swControlOptions_Visible = 1
-        swControlOptions_Enabled = 2
-        swControlOptions_SmallGapAbove = 4
-    End Enum
-
-    ' The add-in also writes the control options under this name; same values.
-    Public Enum swPropertyManagerPageControlOptions_e
         swControlOptions_Visible = 1
         swControlOptions_Enabled = 2
         swControlOptions_SmallGapAbove = 4
