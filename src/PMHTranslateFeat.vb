@@ -71,40 +71,40 @@ Public Class PMHTranslateFeat
         Dim errs As Integer
 
         ' die PropertyManagerPage erstellen und Titelleiste, buttonFlags hinzufügen
-        propMan = theApp.CreatePropertyManagerPage(lstrTranslate, (swPropertyManagerPageOptions_e.swPropertyManagerOptions_CancelButton + swPropertyManagerPageOptions_e.swPropertyManagerOptions_OkayButton), Me, errs)
+        propMan = theApp.CreatePropertyManagerPage(lstrTranslate, swPropertyManagerPageOptions_e.swPropertyManagerOptions_CancelButton + swPropertyManagerPageOptions_e.swPropertyManagerOptions_OkayButton, Me, errs)
 
         propMan.SetMessage(lstrTransMessage, 3)
 
-            group = propMan.AddGroupBox(0, lstrCurLang, 12)
+        group = propMan.AddGroupBox(0, lstrCurLang, swAddGroupBoxOptions_e.swGroupBoxOptions_Expanded + swAddGroupBoxOptions_e.swGroupBoxOptions_Visible)
 
-            Dim object_selection(3) As Object
-            object_selection(1) = CType(93, swSelectType_e)
-            object_selection(2) = swSelectType_e.swSelDIMENSIONS
-            object_selection(3) = swSelectType_e.swSelSFSYMBOLS
+        Dim object_selection(3) As Object
+        object_selection(1) = swSelectType_e.swSelBLOCKINST
+        object_selection(2) = swSelectType_e.swSelDIMENSIONS
+        object_selection(3) = swSelectType_e.swSelSFSYMBOLS
 
-            groupLan = propMan.AddGroupBox(2, lstrNewLanguage, 12)
-            langList = groupLan.AddControl(13, (swPropertyManagerPageControlType_e.swControlType_Combobox), lstrLangToInsert, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Sprache")
-            For i As Int16 = 0 To prefNoOfLanguges - 1
-                langList.AddItems(prefLanguages(i).name)
-            Next
+        groupLan = propMan.AddGroupBox(2, lstrNewLanguage, swAddGroupBoxOptions_e.swGroupBoxOptions_Expanded + swAddGroupBoxOptions_e.swGroupBoxOptions_Visible)
+        langList = groupLan.AddControl(13, swPropertyManagerPageControlType_e.swControlType_Combobox, lstrLangToInsert, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Sprache")
+        For i As Int16 = 0 To prefNoOfLanguges - 1
+            langList.AddItems(prefLanguages(i).name)
+        Next
 
-            groupOpt = propMan.AddGroupBox(11, "Optionen", 12)
-            tiff = groupOpt.AddControl((12 + 3), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrCreateTiff, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Tiff erzeugen")
-            props = groupOpt.AddControl((12 + 4), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Platzhalter übersetzen")
-            transAll = groupOpt.AddControl((12 + 1), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransCompleteDrw, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Alles übersetzen")
-            ' Full translation is on by default. Without it, OK only runs the TIFF export and the
-            ' log handling.
-            transAll.Checked = True
+        groupOpt = propMan.AddGroupBox(11, "Optionen", swAddGroupBoxOptions_e.swGroupBoxOptions_Expanded + swAddGroupBoxOptions_e.swGroupBoxOptions_Visible)
+        tiff = groupOpt.AddControl(15, swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrCreateTiff, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Tiff erzeugen")
+        props = groupOpt.AddControl(16, swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Platzhalter übersetzen")
+        transAll = groupOpt.AddControl(13, swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrTransCompleteDrw, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Alles übersetzen")
+        ' Full translation is on by default. Without it, OK only runs the TIFF export and the
+        ' log handling.
+        transAll.Checked = True
 
-            groupExt = propMan.AddGroupBox(12 + 2 + 2 + 1, "Extras", 4)
-            opti1 = groupExt.AddControl((12), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrProtocol, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Protkoll")
-            propsExt = groupExt.AddControl((12 + 4), (swPropertyManagerPageControlType_e.swControlType_Checkbox), lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Platzhalter umwandeln")
-            transSingleLang = groupExt.AddControl((12 + 2), (swPropertyManagerPageControlType_e.swControlType_Checkbox), "Einzelne Sprache", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Einzelne Sprache übersetzen")
-            langList2 = groupExt.AddControl((12 + 3), (swPropertyManagerPageControlType_e.swControlType_Combobox), "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
-            For i As Int16 = 0 To prefNoOfLanguges - 1
-                langList2.AddItems(prefLanguages(i).name)
-            Next
-            setLan = groupExt.AddControl((16), (swPropertyManagerPageControlType_e.swControlType_Checkbox), "Sprache setzen", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Sprache setzen")
+        groupExt = propMan.AddGroupBox(17, "Extras", swAddGroupBoxOptions_e.swGroupBoxOptions_Visible)
+        opti1 = groupExt.AddControl(12, swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrProtocol, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Protkoll")
+        propsExt = groupExt.AddControl(16, swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Platzhalter umwandeln")
+        transSingleLang = groupExt.AddControl(14, swPropertyManagerPageControlType_e.swControlType_Checkbox, "Einzelne Sprache", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Einzelne Sprache übersetzen")
+        langList2 = groupExt.AddControl(15, swPropertyManagerPageControlType_e.swControlType_Combobox, "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
+        For i As Int16 = 0 To prefNoOfLanguges - 1
+            langList2.AddItems(prefLanguages(i).name)
+        Next
+        setLan = groupExt.AddControl(16, swPropertyManagerPageControlType_e.swControlType_Checkbox, "Sprache setzen", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Sprache setzen")
 
     End Sub ' initPage
 
