@@ -10,7 +10,7 @@ Public Class PMHInsert
 	Implements SWPublished.PropertyManagerPage2Handler2
 
     Private propMan As PropertyManagerPage2
-	Private group_Renamed As PropertyManagerPageGroup
+	Private group As PropertyManagerPageGroup
 	Private Text As PropertyManagerPageTextbox
 	Private list As PropertyManagerPageListbox
 	Private labelRange As PropertyManagerPageLabel
@@ -30,7 +30,7 @@ Public Class PMHInsert
 	Private lbDispLangList As PropertyManagerPageLabel
 	Private dispLangList As PropertyManagerPageCombobox
 
-	Private filter_Renamed As PropertyManagerPageTextbox
+	Private filter As PropertyManagerPageTextbox
 	Private search As PropertyManagerPageButton
 	Private word As PropertyManagerPageLabel
 
@@ -80,24 +80,24 @@ Public Class PMHInsert
 		' Control ids are matched in the handlers: 100 range, 2 list, 3 filter, 4 search button,
 		' 13 insert language, 14 display language. Changing an id here without changing the
 		' handler breaks that event.
-		group_Renamed = propMan.AddGroupBox(0, "Textblock", swAddGroupBoxOptions_e.swGroupBoxOptions_Visible Or swAddGroupBoxOptions_e.swGroupBoxOptions_Expanded)
+		group = propMan.AddGroupBox(0, "Textblock", swAddGroupBoxOptions_e.swGroupBoxOptions_Visible Or swAddGroupBoxOptions_e.swGroupBoxOptions_Expanded)
 
 
-		labelRange = group_Renamed.AddControl(90, swPropertyManagerPageControlType_e.swControlType_Label, "Wörterbuchbereich", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Wählen Sie den Bereich des Wörterbuchs aus!")
+		labelRange = group.AddControl(90, swPropertyManagerPageControlType_e.swControlType_Label, "Wörterbuchbereich", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Wählen Sie den Bereich des Wörterbuchs aus!")
 		labelRange.Caption = "Wörterbuchbereich:"
-		range = group_Renamed.AddControl(100, swPropertyManagerPageControlType_e.swControlType_Combobox, lstrLanguage, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Wählen Sie den Bereich des Wörterbuchs aus!")
+		range = group.AddControl(100, swPropertyManagerPageControlType_e.swControlType_Combobox, lstrLanguage, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Wählen Sie den Bereich des Wörterbuchs aus!")
 
-		list = group_Renamed.AddControl(2, swPropertyManagerPageControlType_e.swControlType_Listbox, "Textblock", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Wählen Sie den Text aus der eingefügt werden soll")
+		list = group.AddControl(2, swPropertyManagerPageControlType_e.swControlType_Listbox, "Textblock", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Wählen Sie den Text aus der eingefügt werden soll")
 		list.Height = 200
 
 
-		word = group_Renamed.AddControl(90, swPropertyManagerPageControlType_e.swControlType_Label, "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "")
+		word = group.AddControl(90, swPropertyManagerPageControlType_e.swControlType_Label, "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "")
 		word.Style = 8
 
 		groupLan = propMan.AddGroupBox(12, lstrOptions, swAddGroupBoxOptions_e.swGroupBoxOptions_Visible Or swAddGroupBoxOptions_e.swGroupBoxOptions_Expanded)
 
-		filter_Renamed = group_Renamed.AddControl(3, swPropertyManagerPageControlType_e.swControlType_Textbox, "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Filter")
-		search = group_Renamed.AddControl(4, swPropertyManagerPageControlType_e.swControlType_Button, "Suche", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Suche")
+		filter = group.AddControl(3, swPropertyManagerPageControlType_e.swControlType_Textbox, "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Filter")
+		search = group.AddControl(4, swPropertyManagerPageControlType_e.swControlType_Button, "Suche", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Suche")
 
 
 		lbLangList = groupLan.AddControl(110, swPropertyManagerPageControlType_e.swControlType_Label, lstrLangToInsert, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Sprache der Textliste")
@@ -162,24 +162,24 @@ Public Class PMHInsert
 				w = theDBConnection.reader.Item(column) & "" ' a NULL cell reads as ""
 				' Search reads the whole table and filters in code, so it ignores the range chosen
 				' in the range combobox. An empty filter or a lone "%" lists every row.
-				If Me.filter_Renamed.Text = "" Or Me.filter_Renamed.Text = "%" Then
+				If Me.filter.Text = "" Or Me.filter.Text = "%" Then
 					Me.list.AddItems(w)
 				Else
-					If (Left(Me.filter_Renamed.Text, 1) = "%") And (Right(Me.filter_Renamed.Text, 1) = "%") Then
+					If (Left(Me.filter.Text, 1) = "%") And (Right(Me.filter.Text, 1) = "%") Then
 						' Filter "%x%" keeps rows whose text contains x, ignoring case. The outer
 						' "%" are cut off first, so "%rohr%" (length 6) becomes "rohr" and matches
 						' "Stahlrohr". "%%" leaves an empty search string, which InStr finds at
 						' position 1, so every row is kept.
-						If InStr(1, LCase(w), LCase(Left(Right(Me.filter_Renamed.Text, Len(Me.filter_Renamed.Text) - 1), Len(Me.filter_Renamed.Text) - 2))) Then Me.list.AddItems(w)
-					ElseIf (Right(Me.filter_Renamed.Text, 1) = "%") Then
+						If InStr(1, LCase(w), LCase(Left(Right(Me.filter.Text, Len(Me.filter.Text) - 1), Len(Me.filter.Text) - 2))) Then Me.list.AddItems(w)
+					ElseIf (Right(Me.filter.Text, 1) = "%") Then
 						' Filter "x%" is a case-insensitive prefix test. "Rohr%" compares the
 						' first 4 characters of each row with "rohr".
-						If LCase(Left(w, Len(Me.filter_Renamed.Text) - 1)) = LCase(Left(Me.filter_Renamed.Text, Len(Me.filter_Renamed.Text) - 1)) Then Me.list.AddItems(w)
-					ElseIf (Left(Me.filter_Renamed.Text, 1) = "%") Then
+						If LCase(Left(w, Len(Me.filter.Text) - 1)) = LCase(Left(Me.filter.Text, Len(Me.filter.Text) - 1)) Then Me.list.AddItems(w)
+					ElseIf (Left(Me.filter.Text, 1) = "%") Then
 						' Filter "%x" is the matching case-insensitive suffix test on the last Len
 						' - 1 characters.
-						If LCase(Right(w, Len(Me.filter_Renamed.Text) - 1)) = LCase(Right(Me.filter_Renamed.Text, Len(Me.filter_Renamed.Text) - 1)) Then Me.list.AddItems(w)
-					ElseIf w = Me.filter_Renamed.Text Then
+						If LCase(Right(w, Len(Me.filter.Text) - 1)) = LCase(Right(Me.filter.Text, Len(Me.filter.Text) - 1)) Then Me.list.AddItems(w)
+					ElseIf w = Me.filter.Text Then
 						Me.list.AddItems(w)
 					End If
 

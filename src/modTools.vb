@@ -201,10 +201,10 @@ Module modTools
 
     End Sub
 
-    Public Sub errMsg(ByRef er As ErrObject, ByRef module_Renamed As String, ByRef funct As String)
+    Public Sub errMsg(ByRef er As ErrObject, ByRef moduleName As String, ByRef funct As String)
 
         trcMsg("***FEHLER***" & vbCrLf & _
-                "Module:       " & module_Renamed & vbCrLf & _
+                "Module:       " & moduleName & vbCrLf & _
                 "Function:     " & funct & vbCrLf & _
                 "Fehler:       " & Err.Number & vbCrLf & _
                 "Source:       " & er.Source & vbCrLf & _
