@@ -18,7 +18,7 @@ Public Class PMHTranslateFeat
     Dim group As PropertyManagerPageGroup
     Dim groupSel As PropertyManagerPageGroup
     Dim groupOpt As PropertyManagerPageGroup
-    Dim opti1 As PropertyManagerPageCheckbox
+    Dim protocol As PropertyManagerPageCheckbox
     Dim props As PropertyManagerPageCheckbox 'Properties
     Dim propsExt As PropertyManagerPageCheckbox 'Properties (Extras)
     Dim explode As PropertyManagerPageCheckbox 'Explode assembly
@@ -29,7 +29,7 @@ Public Class PMHTranslateFeat
     Dim groupLan As PropertyManagerPageGroup
     Dim transAll As PropertyManagerPageCheckbox
     Dim langList As PropertyManagerPageCombobox
-    Dim langList2 As PropertyManagerPageCombobox
+    Dim singleLangList As PropertyManagerPageCombobox
     Dim transSingleLang As PropertyManagerPageCheckbox
     Dim groupExt As PropertyManagerPageGroup
     Dim bTiff As Boolean
@@ -37,8 +37,8 @@ Public Class PMHTranslateFeat
     Dim bTransSingleLan As Boolean
     Dim nReason As Integer
     Dim sLangList As String
-    Dim sLangList2 As String
-    Dim bOpti1 As Boolean
+    Dim sSingleLang As String
+    Dim bProtocol As Boolean
     Dim bOpt1 As Boolean
     Dim bOpt2 As Boolean
     Public oDoc As ModelDoc2
@@ -97,12 +97,12 @@ Public Class PMHTranslateFeat
         transAll.Checked = True
 
         groupExt = propMan.AddGroupBox(17, "Extras", swAddGroupBoxOptions_e.swGroupBoxOptions_Visible)
-        opti1 = groupExt.AddControl(12, swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrProtocol, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Protkoll")
+        protocol = groupExt.AddControl(12, swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrProtocol, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Protkoll")
         propsExt = groupExt.AddControl(16, swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Platzhalter umwandeln")
         transSingleLang = groupExt.AddControl(14, swPropertyManagerPageControlType_e.swControlType_Checkbox, "Einzelne Sprache", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Einzelne Sprache übersetzen")
-        langList2 = groupExt.AddControl(15, swPropertyManagerPageControlType_e.swControlType_Combobox, "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
+        singleLangList = groupExt.AddControl(15, swPropertyManagerPageControlType_e.swControlType_Combobox, "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
         For i As Int16 = 0 To prefNoOfLanguges - 1
-            langList2.AddItems(prefLanguages(i).name)
+            singleLangList.AddItems(prefLanguages(i).name)
         Next
         setLan = groupExt.AddControl(16, swPropertyManagerPageControlType_e.swControlType_Checkbox, "Sprache setzen", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Sprache setzen")
 
@@ -134,7 +134,7 @@ Public Class PMHTranslateFeat
                 ' The second language is passed only when the single-language option is checked.
                 ' Otherwise an empty string is passed.
                 If bTransSingleLan Then
-                    sLangListOut = getColumnName(sLangList2)
+                    sLangListOut = getColumnName(sSingleLang)
                 Else
                     sLangListOut = ""
                 End If
@@ -171,7 +171,7 @@ Public Class PMHTranslateFeat
 
             ' Only when the log option was checked is the log opened in notepad, without waiting
             ' for notepad to exit.
-            If bOpti1 = True Then
+            If bProtocol = True Then
                 trcMsg("Call Shell('notepad " & prefHomePath & "\log\protokoll.txt')")
                 Shell("notepad """ & prefHomePath & "\log\protokoll.txt""")
             End If
@@ -229,10 +229,10 @@ errHandler:
         transProps = props.Checked Or propsExt.Checked
         bTransAll = transAll.Checked
         bTransSingleLan = transSingleLang.Checked
-        sLangList2 = langList2.ItemText(langList2.CurrentSelection)
+        sSingleLang = singleLangList.ItemText(singleLangList.CurrentSelection)
         sLangList = langList.ItemText(langList.CurrentSelection)
         bTiff = tiff.Checked
-        bOpti1 = opti1.Checked
+        bProtocol = protocol.Checked
 
         trcMsg("PropertyManagerPage2Handler2_OnClose.")
     End Sub

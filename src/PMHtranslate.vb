@@ -20,7 +20,7 @@ Public Class PMHTranslate
 
     Private groupSel As PropertyManagerPageGroup
     Private groupOpt As PropertyManagerPageGroup
-    Private opti1 As PropertyManagerPageCheckbox
+    Private protocol As PropertyManagerPageCheckbox
     Private props As PropertyManagerPageCheckbox
     Private propsExt As PropertyManagerPageCheckbox
     Private explode As PropertyManagerPageCheckbox
@@ -30,7 +30,7 @@ Public Class PMHTranslate
     Private groupLan As PropertyManagerPageGroup
     Private transAll As PropertyManagerPageCheckbox
     Private langList As PropertyManagerPageCombobox
-    Private langList2 As PropertyManagerPageCombobox
+    Private singleLangList As PropertyManagerPageCombobox
     Private transSingleLang As PropertyManagerPageCheckbox
     Private groupExt As PropertyManagerPageGroup
 
@@ -44,8 +44,8 @@ Public Class PMHTranslate
     Private nReason As Integer
 
     Private sLangList As String
-    Private sLangList2 As String
-    Private bOpti1 As Boolean
+    Private sSingleLang As String
+    Private bProtocol As Boolean
     Private bOpt1 As Boolean
     Private bOpt2 As Boolean
     Private nSelCnt As Short
@@ -125,7 +125,7 @@ Public Class PMHTranslate
             swAddControlOptions_e.swControlOptions_SmallGapAbove, "Sprache")
 
         ' Items are added in the order of prefLanguages, so a combobox index equals the
-        ' prefLanguages index. OnClose relies on this for langList2.
+        ' prefLanguages index. OnClose relies on this for singleLangList.
         For il = 0 To prefNoOfLanguges - 1
             langList.AddItems(prefLanguages(il).name)
         Next
@@ -161,7 +161,7 @@ Public Class PMHTranslate
                                swAddGroupBoxOptions_e.swGroupBoxOptions_Visible)
 
         ' Add checkboxes to the group
-        opti1 = groupExt.AddControl(12, _
+        protocol = groupExt.AddControl(12, _
             swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrProtocol,
             swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, _
             swAddControlOptions_e.swControlOptions_Enabled + _
@@ -179,7 +179,7 @@ Public Class PMHTranslate
            swAddControlOptions_e.swControlOptions_Enabled + _
            swAddControlOptions_e.swControlOptions_Visible, "Einzelne Sprache übersetzen")
 
-        langList2 = groupExt.AddControl(15, _
+        singleLangList = groupExt.AddControl(15, _
             swPropertyManagerPageControlType_e.swControlType_Combobox, "", _
             swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, _
             swAddControlOptions_e.swControlOptions_Enabled + _
@@ -187,7 +187,7 @@ Public Class PMHTranslate
             swAddControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
 
         For il = 0 To prefNoOfLanguges - 1
-            langList2.AddItems(prefLanguages(il).name)
+            singleLangList.AddItems(prefLanguages(il).name)
         Next
 
 
@@ -221,14 +221,14 @@ Public Class PMHTranslate
                 ' With "translate all" set, any selection is ignored. Otherwise, nothing is
                 ' translated when the selection box was empty.
                 If bTransAll Then
-                    translateDrw(oDoc, getColumnName(sLangList), sLangList2)
+                    translateDrw(oDoc, getColumnName(sLangList), sSingleLang)
                 Else    ' gewählte Objekte übersetzen
                     If nSelCnt > 0 Then
                         sel = oDoc.SelectionManager
                         ' Items are taken from the document's selection manager, which is indexed
                         ' from 1. The selection box count only serves as a guard.
                         For il = 1 To sel.GetSelectedObjectCount()
-                            translateObject(sel.GetSelectedObject5(il), getColumnName(sLangList), sLangList2)
+                            translateObject(sel.GetSelectedObject5(il), getColumnName(sLangList), sSingleLang)
                         Next
                     End If
 
@@ -268,7 +268,7 @@ Public Class PMHTranslate
                     theProtFile = Nothing
                 End If
 
-                If bOpti1 Then
+                If bProtocol Then
                     s = "Call Shell('notepad " & prefHomePath & "\log\protokoll.txt')"
                     Call trcMsg(s)
                     Shell("notepad """ & prefHomePath & "\log\protokoll.txt""", AppWinStyle.MinimizedFocus)
@@ -334,17 +334,17 @@ Public Class PMHTranslate
         transProps = props.Checked Or propsExt.Checked
         bTransAll = transAll.Checked
         bTransSingleLan = transSingleLang.Checked
-        ' An empty sLangList2 means no single language was chosen.
-        If bTransSingleLan And langList2.CurrentSelection >= 0 Then
-            sLangList2 = prefLanguages(langList2.CurrentSelection).column
+        ' An empty sSingleLang means no single language was chosen.
+        If bTransSingleLan And singleLangList.CurrentSelection >= 0 Then
+            sSingleLang = prefLanguages(singleLangList.CurrentSelection).column
         Else
-            sLangList2 = ""
+            sSingleLang = ""
         End If
         ' The combobox text is passed on, and AfterClose maps this name to a column through
         ' getColumnName.
         sLangList = langList.ItemText(langList.CurrentSelection)
         bTiff = tiff.Checked
-        bOpti1 = opti1.Checked
+        bProtocol = protocol.Checked
         nSelCnt = sel.ItemCount
         s = "PropertyManagerPage2Handler2_OnClose."
         Call trcMsg(s)
