@@ -173,7 +173,7 @@ Public Module Example
             Case "frmEntry"
                 Dim texts = If(entryTexts, "").Split(";"c)
                 Dim fields As New List(Of String)
-                For i = 0 To prefNoOfLanguges - 1
+                For i = 0 To prefNoOfLanguages - 1
                     Dim box = f.Controls.Find("_txt_" & i, False)(0)
                     If entryTexts IsNot Nothing And i < texts.Length Then box.Text = texts(i)
                     fields.Add(prefLanguages(i).name & "=" & box.Text)

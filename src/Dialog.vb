@@ -27,13 +27,13 @@ Friend Class Dialog
         ' Grid column i takes the name of configured language i, so the column order (german,
         ' english, lang1 onward, range) must match prefLanguages. Errors in both loops are
         ' ignored.
-        For i = 0 To prefNoOfLanguges - 1
+        For i = 0 To prefNoOfLanguages - 1
             DataGridView1.Columns(i).HeaderText = prefLanguages(i).name
         Next i
 
-        ' Hides every column from index prefNoOfLanguges on, range included; with 3 languages only
+        ' Hides every column from index prefNoOfLanguages on, range included; with 3 languages only
         ' german, english and lang1 stay visible.
-        For i = prefNoOfLanguges To DataGridView1.Columns.Count - 1
+        For i = prefNoOfLanguages To DataGridView1.Columns.Count - 1
             DataGridView1.Columns(i).Visible = False
         Next i
 
@@ -68,7 +68,7 @@ Friend Class Dialog
 
         If theDBConnection.reader.Read Then
             On Error Resume Next
-            For i = 0 To prefNoOfLanguges - 1
+            For i = 0 To prefNoOfLanguages - 1
                 ' Fields are read by position, so the table's columns must come in the same order
                 ' as the txt fields, german first.
                 dlgEntry.txt(i).Text = CStr(theDBConnection.reader.Item(i))

@@ -84,7 +84,7 @@ Public Class PMHTranslateFeat
 
         groupLan = propMan.AddGroupBox(2, lstrNewLanguage, swAddGroupBoxOptions_e.swGroupBoxOptions_Expanded + swAddGroupBoxOptions_e.swGroupBoxOptions_Visible)
         langList = groupLan.AddControl(13, swPropertyManagerPageControlType_e.swControlType_Combobox, lstrLangToInsert, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Sprache")
-        For i As Int16 = 0 To prefNoOfLanguges - 1
+        For i As Int16 = 0 To prefNoOfLanguages - 1
             langList.AddItems(prefLanguages(i).name)
         Next
 
@@ -101,7 +101,7 @@ Public Class PMHTranslateFeat
         propsExt = groupExt.AddControl(16, swPropertyManagerPageControlType_e.swControlType_Checkbox, lstrTransVars, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled, "Platzhalter umwandeln")
         transSingleLang = groupExt.AddControl(14, swPropertyManagerPageControlType_e.swControlType_Checkbox, "Einzelne Sprache", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Einzelne Sprache übersetzen")
         singleLangList = groupExt.AddControl(15, swPropertyManagerPageControlType_e.swControlType_Combobox, "", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
-        For i As Int16 = 0 To prefNoOfLanguges - 1
+        For i As Int16 = 0 To prefNoOfLanguages - 1
             singleLangList.AddItems(prefLanguages(i).name)
         Next
         setLan = groupExt.AddControl(16, swPropertyManagerPageControlType_e.swControlType_Checkbox, "Sprache setzen", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Enabled, "Sprache setzen")

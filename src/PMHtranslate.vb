@@ -126,7 +126,7 @@ Public Class PMHTranslate
 
         ' Items are added in the order of prefLanguages, so a combobox index equals the
         ' prefLanguages index. OnClose relies on this for singleLangList.
-        For il = 0 To prefNoOfLanguges - 1
+        For il = 0 To prefNoOfLanguages - 1
             langList.AddItems(prefLanguages(il).name)
         Next
 
@@ -186,7 +186,7 @@ Public Class PMHTranslate
             swAddControlOptions_e.swControlOptions_Visible + _
             swAddControlOptions_e.swControlOptions_SmallGapAbove, "Einzelne Sprache, die übersetzt werden soll")
 
-        For il = 0 To prefNoOfLanguges - 1
+        For il = 0 To prefNoOfLanguages - 1
             singleLangList.AddItems(prefLanguages(il).name)
         Next
 

@@ -106,7 +106,7 @@ Public Class PMHInsert
 		Dim i As Short
 		' Both language comboboxes list prefLanguages in index order, so a combobox index is also
 		' a prefLanguages index.
-		For i = 0 To prefNoOfLanguges - 1
+		For i = 0 To prefNoOfLanguages - 1
 			langList.AddItems(prefLanguages(i).name)
 		Next i
 
@@ -114,7 +114,7 @@ Public Class PMHInsert
 		lbDispLangList.Caption = "Sprache der Textliste:"
 		dispLangList = groupLan.AddControl(14, swPropertyManagerPageControlType_e.swControlType_Combobox, "Wörterbuchsprache", swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Wörterbuchsprache")
 		Dim j As Short
-		For j = 0 To prefNoOfLanguges - 1
+		For j = 0 To prefNoOfLanguages - 1
 			dispLangList.AddItems(prefLanguages(j).name)
 		Next j
 
@@ -345,7 +345,7 @@ Public Class PMHAddWord
 
 		langList = groupLan.AddControl(13, swPropertyManagerPageControlType_e.swControlType_Combobox, lstrLangToInsert, swPropertyManagerPageControlLeftAlign_e.swControlAlign_LeftEdge, swAddControlOptions_e.swControlOptions_Visible Or swAddControlOptions_e.swControlOptions_Enabled Or swAddControlOptions_e.swControlOptions_SmallGapAbove, "Sprache")
 		Dim i As Short
-		For i = 0 To prefNoOfLanguges - 1
+		For i = 0 To prefNoOfLanguages - 1
 			langList.AddItems(prefLanguages(i).name)
 		Next i
 

@@ -13,7 +13,7 @@ Friend Class frmEntry
         InitializeComponent()
 
         ' The further languages get a label and a text box each below the German one.
-        Dim n As Integer = Math.Max(prefNoOfLanguges, 1)
+        Dim n As Integer = Math.Max(prefNoOfLanguages, 1)
         ReDim txt(n - 1)
         txt(0) = _txt_0
         _lbl_0.Text = prefLanguages(0).name

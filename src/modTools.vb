@@ -39,7 +39,7 @@ Module modTools
         Dim bitmap As String
     End Structure
     Public prefLanguages(20) As tLanguage
-    Public prefNoOfLanguges As Integer
+    Public prefNoOfLanguages As Integer
 
     Public languagesColumnNames As Hashtable
     Public languagesNames As Hashtable
@@ -173,8 +173,8 @@ Module modTools
         languagesColumnNames = New Hashtable
         languagesNames = New Hashtable
 
-        prefNoOfLanguges = 0
-        prefNoOfLanguges = CShort(getString("Languages", "count", 0, prefIniFile))
+        prefNoOfLanguages = 0
+        prefNoOfLanguages = CShort(getString("Languages", "count", 0, prefIniFile))
         prefLanguages(0).name = "Deutsch"
         prefLanguages(0).column = "GERMAN"
         prefLanguages(0).bitmap = "german.bmp"
@@ -185,8 +185,8 @@ Module modTools
         prefLanguages(1).bitmap = "english.bmp"
         languagesColumnNames.Add(prefLanguages(1).name, "english")
         languagesNames.Add("english", prefLanguages(1).name)
-        prefNoOfLanguges += 2
-        For i As Short = 2 To prefNoOfLanguges - 1
+        prefNoOfLanguages += 2
+        For i As Short = 2 To prefNoOfLanguages - 1
             With prefLanguages(i)
                 .name = getString("Languages", "name_" & i - 1, "Sprache " & i - 1, prefIniFile)
                 .bitmap = getString("Languages", "bitmap_" & i - 1, "", prefIniFile)
@@ -195,7 +195,7 @@ Module modTools
             languagesColumnNames.Add(prefLanguages(i).name, "lang" & i - 1)
             languagesNames.Add("lang" & i - 1, prefLanguages(i).name)
         Next i
-        For i As Short = 0 To prefNoOfLanguges - 1
+        For i As Short = 0 To prefNoOfLanguages - 1
             trcMsg(prefLanguages(i).name & " " & prefLanguages(i).bitmap)
         Next
 
@@ -538,7 +538,7 @@ Fehler:
         sql = "SELECT " & toLang & " FROM tdictionary" & vbCrLf & _
                 " WHERE GERMAN  = '" & escapeSQL(word) & "' OR" & vbCrLf & _
               "       ENGLISH = '" & escapeSQL(word) & "'"
-        For lang = 1 To prefNoOfLanguges
+        For lang = 1 To prefNoOfLanguages
             sql = sql & " OR" & vbCrLf & _
                   "       LANG" & lang & " = '" & escapeSQL(word) & "'"
         Next

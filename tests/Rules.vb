@@ -73,7 +73,7 @@ Public Class Rules
     Public Sub InitGlobalVars_TakesDefaultsForMissingKeys()
         Fresh(config:="[Security]" & vbLf & "LicenceType={1}" & vbLf)
         Assert.Contains("Demolizenz ist abgelaufen!", Start("load"))
-        Assert.Equal(2, prefNoOfLanguges)
+        Assert.Equal(2, prefNoOfLanguages)
         Assert.Equal("Englisch", prefLanguages(1).name)
         Assert.Equal("access", prefDataBaseType)
         Assert.Equal(Home & "\log\landman.log", prefLogFileName)
