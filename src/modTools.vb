@@ -301,9 +301,9 @@ Fehler:
     Public Function getRanges() As Hashtable
 
         Dim i As Short
-        Dim conn As Hashtable
+        Dim ranges As Hashtable
 
-        conn = New Hashtable
+        ranges = New Hashtable
         i = 0
         trcMsg("select Bereich")
         theDBConnection.connect()
@@ -314,11 +314,11 @@ Fehler:
             trcMsg("rangesAdd")
             trcMsg("range: " & CStr(theDBConnection.reader("range")))
             Debug.Print(theDBConnection.reader("range"))
-            conn.Add(CStr(i), CStr(theDBConnection.reader("range")))
+            ranges.Add(CStr(i), CStr(theDBConnection.reader("range")))
             i += 1
         End While
         theDBConnection.disconnect()
-        Return conn
+        Return ranges
 
     End Function
 
@@ -326,17 +326,17 @@ Fehler:
 
         Dim r, c As Short
         Dim i As Short
-        Dim conn As Hashtable
+        Dim texts As Hashtable
 
         On Error GoTo Fehler
 
         trcMsg("getTextFromObject() begin")
-        conn = New Hashtable
+        texts = New Hashtable
         If TypeOf obj Is SldWorks.Note Then
-            conn.Add(CStr(i), obj.GetText)
+            texts.Add(CStr(i), obj.GetText)
             i += 1
         ElseIf TypeOf obj Is SldWorks.SFSymbol Then
-            conn.Add(CStr(i), obj.GetText(2))
+            texts.Add(CStr(i), obj.GetText(2))
             i += 1
         ElseIf TypeOf obj Is SldWorks.SketchBlockInstance Then
             Dim objBlock As SldWorks.SketchBlockInstance
@@ -349,7 +349,7 @@ Fehler:
                     ' Überspringen von Attributen, da wir die eh als LinkedText haben
                     If TypeOf objNoteArray(r) Is SldWorks.Note Then
                         objNote = objNoteArray(r)
-                        conn.Add(CStr(i), objNote.GetText)
+                        texts.Add(CStr(i), objNote.GetText)
                         i += 1
                     End If
                 Next
@@ -360,23 +360,23 @@ Fehler:
             cols = obj.RowCount
             For r = 0 To cols - 1
                 For c = 0 To rows - 1
-                    conn.Add(CStr(i), obj.Text(r, c))
+                    texts.Add(CStr(i), obj.Text(r, c))
                     i += 1
                 Next
             Next
         ElseIf TypeOf obj Is SldWorks.DisplayDimension Then
-            conn.Add(CStr(i), obj.GetText(swDimensionTextParts_e.swDimensionTextCalloutBelow))
+            texts.Add(CStr(i), obj.GetText(swDimensionTextParts_e.swDimensionTextCalloutBelow))
             i += 1
-            conn.Add(CStr(i), obj.GetText(swDimensionTextParts_e.swDimensionTextCalloutAbove))
+            texts.Add(CStr(i), obj.GetText(swDimensionTextParts_e.swDimensionTextCalloutAbove))
             i += 1
-            conn.Add(CStr(i), obj.GetText(swDimensionTextParts_e.swDimensionTextPrefix))
+            texts.Add(CStr(i), obj.GetText(swDimensionTextParts_e.swDimensionTextPrefix))
             i += 1
-            conn.Add(CStr(i), obj.GetText(swDimensionTextParts_e.swDimensionTextSuffix))
+            texts.Add(CStr(i), obj.GetText(swDimensionTextParts_e.swDimensionTextSuffix))
             i += 1
         Else
             trcMsg("Keinen Text gefunden!")
         End If
-        getTextFromObject = conn
+        getTextFromObject = texts
 
         trcMsg("getTextFromObject() end")
         Exit Function
@@ -574,7 +574,6 @@ Fehler:
         Dim swDimension As SldWorks.Dimension
         Dim vSheet As Object
         Dim varBlockDefArray As Object
-        Dim vsheetName As String
         Dim swBlockDef As SketchBlockDefinition
         Dim varBlockRefArray As Object
         Dim varAttributes As Object
@@ -592,14 +591,12 @@ Fehler:
             vSheet = swDrawing.GetSheetNames
             '** Do over each sheet
             For iSheet = 0 To UBound(vSheet)
-                vsheetName = "Übersetze Blatt: " + vSheet(iSheet)
-                trcMsg(vsheetName)
+                trcMsg("Übersetze Blatt: " + vSheet(iSheet))
                 varRet = swDrawing.ActivateSheet(vSheet(iSheet))
 
                 '** Loop over each view
                 Try
-                    vsheetName = "Übersetze: Texte"
-                    trcMsg(vsheetName)
+                    trcMsg("Übersetze: Texte")
                     swView = swDrawing.GetFirstView
                     Do While Not swView Is Nothing
                         swNote = swView.GetFirstNote
@@ -618,8 +615,7 @@ Fehler:
                 End Try
 
                 Try
-                    vsheetName = "Übersetze: Oberflächensymbole"
-                    trcMsg(vsheetName)
+                    trcMsg("Übersetze: Oberflächensymbole")
                     swView = swDrawing.GetFirstView
                     '** Loop over each view
                     Do While Not swView Is Nothing
@@ -638,8 +634,7 @@ Fehler:
                 End Try
 
                 Try
-                    vsheetName = "Übersetze: Tabellen"
-                    trcMsg(vsheetName)
+                    trcMsg("Übersetze: Tabellen")
                     '** Loop over each view
                     swView = swModel.GetFirstView
                     Do While Not swView Is Nothing
@@ -659,8 +654,7 @@ Fehler:
 
                 ' ****************Blöcke Übersetzen*************
                 Try
-                    vsheetName = "Übersetze: Blöcke"
-                    trcMsg(vsheetName)
+                    trcMsg("Übersetze: Blöcke")
 
                     swDrawing = swModel
                     swSkMgr = swModel.SketchManager
@@ -702,8 +696,7 @@ Fehler:
 
                 ' *********Übersetzung der Bemaßungen**********
                 Try
-                    vsheetName = "Übersetze: Bemaßung"
-                    trcMsg(vsheetName)
+                    trcMsg("Übersetze: Bemaßung")
 
                     swDrawing = swModel
 
@@ -791,31 +784,31 @@ Fehler:
 
     Public Sub explodeBlocks(ByRef swModel As SldWorks.ModelDoc2)
 
-        Dim drfModel As SldWorks.DrawingDoc
-        Dim views As SldWorks.View
-        Dim barkBlock As SldWorks.BlockInstance
+        Dim swDrawing As SldWorks.DrawingDoc
+        Dim swView As SldWorks.View
+        Dim swBlockInst As SldWorks.BlockInstance
         Dim i As Integer
         Dim vSheet As Object
 
-        drfModel = swModel
+        swDrawing = swModel
         Dim selData As SelectData
         selData = swModel.SelectionManager.CreateSelectData
         swModel.ClearSelection2(True)
-        vSheet = drfModel.GetSheetNames
+        vSheet = swDrawing.GetSheetNames
         For i = 0 To UBound(vSheet) Step 1
-            drfModel.ActivateSheet(vSheet(i))
-            views = drfModel.GetFirstView
-            Do While Not views Is Nothing
-                barkBlock = views.GetFirstBlockInstance
-                Do While Not barkBlock Is Nothing
-                    barkBlock.GetAnnotation.Select3(True, selData)
-                    barkBlock = barkBlock.GetNext
+            swDrawing.ActivateSheet(vSheet(i))
+            swView = swDrawing.GetFirstView
+            Do While Not swView Is Nothing
+                swBlockInst = swView.GetFirstBlockInstance
+                Do While Not swBlockInst Is Nothing
+                    swBlockInst.GetAnnotation.Select3(True, selData)
+                    swBlockInst = swBlockInst.GetNext
                 Loop
-                views = views.GetNextView
+                swView = swView.GetNextView
             Loop
         Next
 
-        drfModel.ExplodeBlockInstance()
+        swDrawing.ExplodeBlockInstance()
 
 
     End Sub
