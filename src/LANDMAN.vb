@@ -449,15 +449,15 @@ ErrorHandler:
 
             On Error Resume Next
             'Return the current name translation
-            Dim test As Object
+            Dim selObj As Object
 
-            test = swSelMgr.GetSelectedObject5(1)
+            selObj = swSelMgr.GetSelectedObject5(1)
 
             Dim name As String
 
-            name = test.GetName
-            selSpalte = (getLanguage(name))
-            test.GetName = name
+            name = selObj.GetName
+            selSpalte = getLanguage(name)
+            selObj.GetName = name
             selSpalteName = languagesNames(selSpalte)
             selName = swSelMgr.GetSelectedObject5(1).GetName
 
@@ -495,20 +495,15 @@ ErrorHandler:
                 End If
             End If
 
-            testStr = "anDictionary begin"
-            trcMsg(testStr)
-            testStr = "Dialog.Data1.Refresh"
-            trcMsg(testStr)
-            testStr = "Dialog.show"
-            trcMsg(testStr)
+            trcMsg("anDictionary begin")
+            trcMsg("Dialog.Data1.Refresh")
+            trcMsg("Dialog.show")
 
             Dim dlgDictionary As Dialog
             dlgDictionary = New Dialog
             dlgDictionary.ShowDialog()
-            testStr = "Dialog.Data1.Refresh"
-            trcMsg(testStr)
-            testStr = "anDictionary end"
-            trcMsg(testStr)
+            trcMsg("Dialog.Data1.Refresh")
+            trcMsg("anDictionary end")
         Catch ex As Exception
             Call errMsg(Err, "modTools", ex.Message)
         End Try

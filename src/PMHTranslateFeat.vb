@@ -129,7 +129,7 @@ Public Class PMHTranslateFeat
             theProtFile.WriteLine("Folgende Texte konnten nicht übersetzt werden:")
 
             'translate prp's too if desired  
-            trcMsg("transAll." & CStr(bTransAll))
+            trcMsg("transAll." & bTransAll)
             If bTransAll = True Then
                 ' The second language is passed only when the single-language option is checked.
                 ' Otherwise an empty string is passed.
@@ -142,7 +142,7 @@ Public Class PMHTranslateFeat
                 translateDrw(oDoc, getColumnName(sLangList), sLangListOut)
             End If
 
-            trcMsg("tiff." & CStr(bTiff))
+            trcMsg("tiff." & bTiff)
             If bTiff = True Then     ' CreateTiff
                 Dim sSheets As Object
                 ' Sheets are exported in the order GetSheetNames returns them.

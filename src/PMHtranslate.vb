@@ -198,8 +198,7 @@ Public Class PMHTranslate
 
         Dim errors As Integer
         Dim warnings As Integer
-        Dim s As String = "PropertyManagerPage2Handler2_AfterClose: Reason = ..."
-        Call trcMsg(s)
+        trcMsg("PropertyManagerPage2Handler2_AfterClose: Reason = ...")
         Dim il As Integer
         Dim sName As String
 
@@ -210,13 +209,10 @@ Public Class PMHTranslate
 
             ' Cancel and every other close reason skip all work and only release oDoc.
             If nReason = swPropertyManagerPageCloseReasons_e.swPropertyManagerPageClose_Okay Then
-                s = "Reason = swPropertyManagerPageClose_Okay"
-                Call trcMsg(s)
-                s = "protokoll: " & prefHomePath & "\log\protokoll.txt"
-                Call trcMsg(s)
+                trcMsg("Reason = swPropertyManagerPageClose_Okay")
+                trcMsg("protokoll: " & prefHomePath & "\log\protokoll.txt")
 
-                s = "transAll." & bTransAll
-                Call trcMsg(s)
+                trcMsg("transAll." & bTransAll)
 
                 ' With "translate all" set, any selection is ignored. Otherwise, nothing is
                 ' translated when the selection box was empty.
@@ -237,8 +233,7 @@ Public Class PMHTranslate
                 ' translated texts.
                 oDoc.EditRebuild()
 
-                s = "tiff." & bTiff
-                Call trcMsg(s)
+                trcMsg("tiff." & bTiff)
 
                 If bTiff Then
                     vSheetNames = oDoc.GetSheetNames
@@ -247,20 +242,17 @@ Public Class PMHTranslate
                     ' never saved, GetPathName is empty, Directory.GetParent throws, and the Catch
                     ' block handles it.
                     For il = 0 To UBound(vSheetNames, 1)
-                        s = "Tiff aus Blatt: " + vSheetNames(il)
-                        Call trcMsg(s)
+                        trcMsg("Tiff aus Blatt: " + vSheetNames(il))
                         oDoc.ActivateSheet(vSheetNames(il))
                         sName = Directory.GetParent(oDoc.GetPathName).FullName & "\" & GetFileNameNoExt(oDoc.GetPathName()) & "-" & CStr(il) & ".tif"
-                        s = "saveAs: " & sName
-                        Call trcMsg(s)
+                        trcMsg("saveAs: " & sName)
                         ' The errors and warnings returned by the save are not checked.
                         oDoc.SaveAs4(sName, swSaveAsVersion_e.swSaveAsCurrentVersion, swSaveAsOptions_e.swSaveAsOptions_Silent, errors, warnings)
                     Next
                 End If
 
                 If theProtFile Is Nothing Then
-                    s = "theProtFile is Nothing"
-                    Call trcMsg(s)
+                    trcMsg("theProtFile is Nothing")
                 Else
                     ' The log is closed before Notepad opens it, so the file is complete when it
                     ' is shown.
@@ -269,13 +261,11 @@ Public Class PMHTranslate
                 End If
 
                 If bProtocol Then
-                    s = "Call Shell('notepad " & prefHomePath & "\log\protokoll.txt')"
-                    Call trcMsg(s)
+                    trcMsg("Call Shell('notepad " & prefHomePath & "\log\protokoll.txt')")
                     Shell("notepad """ & prefHomePath & "\log\protokoll.txt""", AppWinStyle.MinimizedFocus)
                 End If
 
-                s = "Set oDoc = Nothing"
-                Call trcMsg(s)
+                trcMsg("Set oDoc = Nothing")
 
                 oDoc = Nothing
 
@@ -327,8 +317,7 @@ Public Class PMHTranslate
         ' A failing control read does not stop this handler. The affected field keeps its value
         ' from the previous use of the page.
         On Error Resume Next
-        Dim s As String = "PropertyManagerPage2Handler2_OnClose: Reason = ..."
-        Call trcMsg(s)
+        trcMsg("PropertyManagerPage2Handler2_OnClose: Reason = ...")
 
         nReason = Reason
         transProps = props.Checked Or propsExt.Checked
@@ -346,8 +335,7 @@ Public Class PMHTranslate
         bTiff = tiff.Checked
         bProtocol = protocol.Checked
         nSelCnt = sel.ItemCount
-        s = "PropertyManagerPage2Handler2_OnClose."
-        Call trcMsg(s)
+        trcMsg("PropertyManagerPage2Handler2_OnClose.")
     End Sub
 
     Private Sub PropertyManagerPage2Handler2_OnComboboxEditChanged(ByVal Id As Integer, ByVal Text As String) Implements PropertyManagerPage2Handler2.OnComboboxEditChanged
@@ -376,8 +364,7 @@ Public Class PMHTranslate
     End Sub
 
     Private Function PropertyManagerPage2Handler2_OnHelp() As Boolean Implements PropertyManagerPage2Handler2.OnHelp
-        Dim s As String = "hh.exe " & prefHomePath & "\doc\manual.chm"
-        Call trcMsg(s)
+        trcMsg("hh.exe " & prefHomePath & "\doc\manual.chm")
         Shell("hh.exe """ & prefHomePath & "\doc\manual.chm""", AppWinStyle.NormalFocus)
     End Function
 

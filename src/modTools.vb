@@ -215,10 +215,8 @@ Module modTools
     Public Sub trcMsg(ByRef msg As String)
 
         On Error Resume Next
-        Dim Msg1 As String
-        Msg1 = RTrim(msg)
         If theLogFile IsNot Nothing Then
-            theLogFile.WriteLine(Now & " " & Msg1)
+            theLogFile.WriteLine(Now & " " & RTrim(msg))
             theLogFile.Flush()
         End If
 
