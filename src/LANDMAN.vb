@@ -111,7 +111,7 @@ Imports System.Management
 
 
         '<DEBUG> 
-        If Not theApp.RevisionNumber.StartsWith("21") Then
+        If Not theApp.RevisionNumber.StartsWith(MAJOR_VERSION_NUMERIC) Then
             trcMsg("SolidWorks 2013 wird benötigt! (" & theApp.RevisionNumber & ")")
             MsgBox("SolidWorks 2013 wird benötigt! (" & theApp.RevisionNumber & ")", MsgBoxStyle.Information, "LANDMAN 2013")
             ConnectToSW = False
